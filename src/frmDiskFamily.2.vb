@@ -63,13 +63,10 @@ Partial Public Class frmDiskFamily
                                     chkIncludeOnlyThresholdViolations.Checked)
 
 
-            ' The column-adjust options appear only when algorithm sizing is configured.
-            If ColumnsFillAndSortSpace.SizeBy = colSizingAttributes.SizeByAlgorithm Then
-                SizeColumnsByAlgorithm(lvDiskFamilies)
-                grpColAdjust.Visible = True
-            Else
-                grpColAdjust.Visible = False
-            End If
+            ' As on the unit page, the columns are sized by the algorithm and the column-adjust
+            ' options are shown.
+            SizeColumnsByAlgorithm(lvDiskFamilies)
+            grpColAdjust.Visible = True
 
             lvDiskFamilies.ResumeLayout()
 
@@ -335,9 +332,9 @@ errorHandler:
             If rdoAlgorithm.Checked Then
                 SizeColumnsByAlgorithm(lvDiskFamilies)
             ElseIf rdoColDataTextSize.Checked Then
-                SizeColumnsToParameter(lvDiskFamilies, colSizingAttributes.SizeToDataTextSize)
+                SizeColumnsToParameter(lvDiskFamilies, ColWidthSizeToData)
             ElseIf rdoHeadingTextSize.Checked Then
-                SizeColumnsToParameter(lvDiskFamilies, colSizingAttributes.SizeToHeadingTextSize)
+                SizeColumnsToParameter(lvDiskFamilies, ColWidthSizeToHeading)
             Else
                 MsgBox("Please make a selection")
             End If

@@ -348,6 +348,13 @@ Err_Handler:
         bolPctControlIsEntered = False
     End Sub
 
+    Private Sub pctIORate_MouseMove(sender As Object, e As MouseEventArgs) Handles pctIORate.MouseMove
+        ' The position is kept so that the mix sampler can refresh the tooltip where the mouse is.
+        currentX = e.X
+        currentY = e.Y
+        DisplayMixToolTip(e.X, e.Y)
+    End Sub
+
     Private Sub btnGraphUpdate_Click(sender As Object, e As EventArgs) Handles btnGraphUpdate.Click
         'stop or restart graph updates
         If myAppAndUserInfo.IOGraphUpdate Then

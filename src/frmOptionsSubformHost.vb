@@ -224,13 +224,13 @@ ExitTag:
             ' This runs after HostInfoStore so the non-matching-SN message can report the host SN
             ' and type just stored.
             Select Case myAppAndUserInfo.ExecutePermission
-                Case APPLICATION_EXECUTION_PERMISSION.Denied_TrialExpired
+                Case strctAppAndUserInfo.LK_State.ExpiredVsn
                     btnConnect.Enabled = False
                     frmMainR1.tsslLabel1.Text = "The trial period for this codefile has expired. Please contact Example Software @ 555.010.0100"
                     Throw New ApplicationException("The trial period for this codefile has expired. Please contact Example Software @ 555.010.0100")
 
 
-                Case APPLICATION_EXECUTION_PERMISSION.ShortTrialVersion
+                Case strctAppAndUserInfo.LK_State.TrialvsnWithMissingLKFile
                     With frmMainR1
                         .tsProgressBar.Visible = False
                         .tsTrialvsnShortTimeProgressBar.Visible = True
@@ -247,10 +247,10 @@ ExitTag:
                         .tmrShortTrialExecution.Enabled = True
                     End With
 
-                Case APPLICATION_EXECUTION_PERMISSION.ProductionVersion
+                Case strctAppAndUserInfo.LK_State.ProductionVsn
                     frmMainR1.Text &= "(Production version)"
 
-                Case APPLICATION_EXECUTION_PERMISSION.LimitedTimeTrialVersion
+                Case strctAppAndUserInfo.LK_State.TrialVsn
                     ' The title and status bar share LabelText. With 5 days left, the title gets "
                     ' (TrialVersion expires in 5 days.)" and the status reads "This codefile
                     ' expires in 5 days." after Substring drops the closing ")".
@@ -267,10 +267,10 @@ ExitTag:
                     frmMainR1.tsslLabel1.Text = "This codefile expires " & LabelText.Substring(0, LabelText.Length - 1)
 
                 ' These throws leave the buttons unchanged and the data timer stopped.
-                Case APPLICATION_EXECUTION_PERMISSION.Uninitialized
+                Case strctAppAndUserInfo.LK_State.Uninitialized
                     Throw New ApplicationException("Programming error. ""strctAppAndUserInfo.LK_State"" is ""Uninitialized""")
 
-                Case APPLICATION_EXECUTION_PERMISSION.Denied_NonMatching_Host_SN
+                Case strctAppAndUserInfo.LK_State.VersionMismatch
                     Throw New ApplicationException("Host infomation does not agree with License key entries." & vbCrLf & _
                         "Host SN and type = " & CustomerInformation.HostSN.ToString & ", " & CustomerInformation.HostMachineType _
                      & vbCrLf & "LK SN and type = " & CustomerInformation.LK_HostSN.ToString & ", " & CustomerInformation.LK_HostMachineType)
