@@ -14,7 +14,8 @@ Module mdlTabControlHelper
     Dim strError As String = ""
 
     Dim tabTemp As TabPage
-    For Each tabTemp In frmMainR1.TabControl.TabPages
+    ' A copy of the pages is walked, since pages are removed on the way.
+    For Each tabTemp In frmMainR1.TabControl.TabPages.Cast(Of TabPage).ToList()
       If tabTemp.Name.ToUpper <> "TABOPTIONS" Then
         frmMainR1.colRemovedTabs.Add(tabTemp, tabTemp.Name)
         frmMainR1.TabControl.Controls.Remove(tabTemp)

@@ -1,0 +1,23 @@
+''' <summary>The start job: the main window loads as the program joins it.</summary>
+<Collection("Program")>
+Public Class StartTests
+
+  <Fact>
+  Public Sub TheMainWindowStartsOnTheHostOptionsPage()
+    Using boxes As New MessageBoxCloser
+      Dim main = PerformanceDoctor.My.MyProject.Forms.frmMainR1
+      Try
+        main.Show()
+        Assert.Contains(" : Vsn " & myAppAndUserInfo.AppFileVersion, main.Text)
+        Assert.Equal({"tabOptions"}, main.TabControl.TabPages.Cast(Of TabPage).Select(Function(p) p.Name))
+        Dim hostPage = Assert.IsType(Of frmOptionsSubformHost)(Assert.Single(main.OptionPanel.Controls.Cast(Of Control)))
+        Assert.Equal("127.0.0.1", hostPage.txtIPaddr.Text)
+        Assert.Equal("13013", hostPage.txtPort.Text)
+        Assert.Contains("Check of ""IRONPYTHONPATH"" Environment Variable", main.txtPythonStdOut.Text)
+        Assert.Contains("buildEscapedString: WARNING: The first char", boxes.AllText)
+      Finally
+        main.Close()
+      End Try
+    End Using
+  End Sub
+End Class
