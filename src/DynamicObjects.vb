@@ -209,8 +209,7 @@ PROC_ERR:
         End If
 
 PROC_EXIT:
-        ' Every path returns False; success or failure is shown only through the output box and
-        ' message boxes.
+        ' Success, and a refusal while connected, return False; a failure returns True below.
         Return False
 PROC_ERR:
 
@@ -228,7 +227,7 @@ PROC_ERR:
             MsgBox("Error in procedure : CreateDB: Timer will be disabled !" & vbCrLf, _
                   MsgBoxStyle.Exclamation, "CreateDB")
         End If
-        Resume PROC_EXIT
+        Return True
     End Function
 
 
@@ -327,7 +326,7 @@ PROC_ERR:
             MsgBox("Error in procedure : getHostData: Timer will be disabled !" & vbCrLf, _
                   MsgBoxStyle.Exclamation, "getHostData")
         End If
-        Resume PROC_EXIT
+        Return True
     End Function
 
     Public Function MixAndDiskInfo(ByVal command As String, ByRef strErrorMsg As String) As Boolean
@@ -388,7 +387,7 @@ PROC_ERR:
             MsgBox("Error in procedure : MixAndDiskInfoRetrieveDict" & vbCrLf, _
                   MsgBoxStyle.Exclamation, "MixAndDiskInfoRetrieveDict")
         End If
-        Resume PROC_EXIT
+        Return True
     End Function
 
     Public Function retrieveData(ByVal dataType As String) As Long

@@ -94,6 +94,29 @@ ErrorHandler:
         pnlDebug.Visible = Not pnlDebug.Visible
     End Sub
 
+    ''' <summary>
+    ''' The short trial without a licence key file: every ShortTrialExpirationTimerInterval
+    ''' seconds the trial bar steps; after ShortTrialExpirationSeconds polling stops, the host is
+    ''' disconnected and the trial counts as expired, so Connect refuses from then on.
+    ''' </summary>
+    Private Sub tmrShortTrialExecution_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrShortTrialExecution.Tick
+        On Error GoTo ErrorHandler
+
+        ShortTestProgressBarUpdate()
+        myAppAndUserInfo.MissingLKAllowedExecutionTime += strctAppAndUserInfo.ShortTrialExpirationTimerInterval
+        If myAppAndUserInfo.MissingLKAllowedExecutionTime >= strctAppAndUserInfo.ShortTrialExpirationSeconds Then
+            tmrShortTrialExecution.Enabled = False
+            tmrGetData.Enabled = False
+            If WinsockStatus = WinsockConst.Connected Then DisConnect()
+            myAppAndUserInfo.ExpiredTrialVersion = True
+            tsslLabel1.Text = "The trial period for this codefile has expired. Please contact Example Software @ 555.010.0100"
+        End If
+        Exit Sub
+
+ErrorHandler:
+        MsgBox("Error in procedure : tmrShortTrialExecution_Tick" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, "tmrShortTrialExecution_Tick")
+    End Sub
+
     Private Sub frmMainR1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error GoTo ErrorHandler
 

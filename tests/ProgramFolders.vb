@@ -14,7 +14,7 @@ Public Class ProgramFolders
 
   Public Sub New()
     Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
-    For Each folder In {"Python27", "Python27/Lib", "Graphs", "Databases"}
+    For Each folder In {"Python27", "Python27/Lib", "Graphs", "Databases", "RRDTool"}
       Dim fullPath = Path.Combine(Application.StartupPath, folder)
       If Not Directory.Exists(fullPath) Then
         Directory.CreateDirectory(fullPath)
@@ -22,6 +22,9 @@ Public Class ProgramFolders
       End If
     Next
     logsBefore = Directory.GetFiles(Application.StartupPath, "*_PerfDocMixInfo.txt")
+    ' As the build does beside the program: RRDTool\RRDTool.exe is this machine's rrdtool.
+    Dim link = Path.Combine(Application.StartupPath, "RRDTool", "RRDTool.exe")
+    Process.Start(New ProcessStartInfo("/bin/sh", "-c 'ln -sfn ""$(command -v rrdtool)"" """ & link & """'") With {.UseShellExecute = False}).WaitForExit()
   End Sub
 
   Public Sub Dispose() Implements IDisposable.Dispose

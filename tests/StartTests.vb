@@ -5,9 +5,8 @@ Public Class StartTests
   <Fact>
   Public Sub TheMainWindowStartsOnTheHostOptionsPage()
     Using boxes As New MessageBoxCloser
-      Dim main = PerformanceDoctor.My.MyProject.Forms.frmMainR1
+      Dim main = StartMainWindow()
       Try
-        main.Show()
         Assert.Contains(" : Vsn " & myAppAndUserInfo.AppFileVersion, main.Text)
         Assert.Equal({"tabOptions"}, main.TabControl.TabPages.Cast(Of TabPage).Select(Function(p) p.Name))
         Dim hostPage = Assert.IsType(Of frmOptionsSubformHost)(Assert.Single(main.OptionPanel.Controls.Cast(Of Control)))

@@ -1,0 +1,53 @@
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>Starts the program's main window the way the program does, as a new process would.</summary>
+Public Module TestProgram
+
+  ''' <summary>
+  ''' Shows the main window (its Load runs the whole start-up), after putting back the process-wide
+  ''' state a new process starts with. Start-up notices go to the caller's MessageBoxCloser.
+  ''' </summary>
+  Public Function StartMainWindow() As frmMainR1
+    WinsockStatus = WinsockConst.Unknown
+    WinsockRslt = WinsockConst.Unknown
+    myAppAndUserInfo.ExpiredTrialVersion = False
+    myAppAndUserInfo.MissingLKAllowedExecutionTime = 0
+    bolDisableTmrGetData = False
+    Dim main = PerformanceDoctor.My.MyProject.Forms.frmMainR1
+    main.Show()
+    Return main
+  End Function
+
+  ''' <summary>Connects on the Host options page as the user does.</summary>
+  Public Function ConnectTo(main As frmMainR1, port As Integer) As frmOptionsSubformHost
+    Dim hostPage = CType(main.OptionPanel.Controls(0), frmOptionsSubformHost)
+    hostPage.txtPort.Text = port.ToString
+    hostPage.btnConnect.PerformClick()
+    Return hostPage
+  End Function
+End Module
+
+''' <summary>The stand-in ClearPath host (stubs/ClearPathHost) with its sample data, on a free loopback port.</summary>
+Public Class HostStandIn
+  Implements IDisposable
+
+  Public ReadOnly Port As Integer
+  Private ReadOnly host As Process
+
+  Public Sub New()
+    Dim probe As New TcpListener(IPAddress.Loopback, 0)
+    probe.Start()
+    Port = CType(probe.LocalEndpoint, IPEndPoint).Port
+    probe.Stop()
+    Dim folder = AppDomain.CurrentDomain.BaseDirectory
+    host = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", IO.Path.Combine(folder, "ClearPathHost.exe"), Port, IO.Path.Combine(folder, "SampleHostData.txt"))) With {
+      .UseShellExecute = False, .RedirectStandardOutput = True})
+    Assert.Contains("listening", host.StandardOutput.ReadLine())
+  End Sub
+
+  Public Sub Dispose() Implements IDisposable.Dispose
+    host.Kill()
+    host.Dispose()
+  End Sub
+End Class
