@@ -119,19 +119,18 @@ ErrHandler:
                 ' Only the picker's time of day counts, so the span is under 24 hours. For
                 ' example, 01:30 gives 1*3600 + 30*60 = 5400 seconds.
                 myAppAndUserInfo.GraphWidthSecs = dtmGraphStartEndDiff.Value.Hour * 3600 + dtmGraphStartEndDiff.Value.Minute * 60 + dtmGraphStartEndDiff.Value.Second
-                ' This is seconds per pixel of the plot area. For example, 5400 seconds across a
-                ' plot 450 pixels wide gives 12.
-                frmProcUtil.SecsPerPixel = myAppAndUserInfo.GraphWidthSecs / (frmProcUtil.X_Right_GraphPixel_UtilFrm - frmProcUtil.X_Left_GraphPixel_UtilFrm)
-                frmIORate.SecsPerPixel = myAppAndUserInfo.GraphWidthSecs / (frmIORate.X_Right_GraphPixel_IOfrm - frmIORate.X_Left_GraphPixel_IOfrm)
                 myAppAndUserInfo.GraphWidthSecsChanged = True
             Else
                 myAppAndUserInfo.GraphWidthSecsChanged = False
-                ' Going back to the original width leaves SecsPerPixel as it is.
                 myAppAndUserInfo.GraphWidthSecs = myAppAndUserInfo.GraphWidthSecsOrig
                 ' The picker shows whole hours and minutes only, so any leftover seconds are
                 ' dropped. For example, 5400 shows as 01:30.
                 dtmGraphStartEndDiff.Value = New Date(1999, 1, 1, myAppAndUserInfo.GraphWidthSecs \ 3600, (myAppAndUserInfo.GraphWidthSecs Mod 3600) \ 60, 0)
             End If
+            ' This is seconds per pixel of the plot area, for the span either way. For example,
+            ' 5400 seconds across a plot 450 pixels wide gives 12.
+            frmProcUtil.SecsPerPixel = myAppAndUserInfo.GraphWidthSecs / (frmProcUtil.X_Right_GraphPixel_UtilFrm - frmProcUtil.X_Left_GraphPixel_UtilFrm)
+            frmIORate.SecsPerPixel = myAppAndUserInfo.GraphWidthSecs / (frmIORate.X_Right_GraphPixel_IOfrm - frmIORate.X_Left_GraphPixel_IOfrm)
 
             '*** set graph end time
             If chkUseGraphEndTime.Checked Then

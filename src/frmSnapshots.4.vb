@@ -168,7 +168,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub pctCoreUse_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub pctCoreUse_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles pctCoreUse.DoubleClick
 
         On Error GoTo ErrorHandler
 

@@ -105,11 +105,13 @@ ErrorExit:
         myAppAndUserInfo.AppFileVersion = System.Diagnostics.FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly.Location).FileVersion
         myAppAndUserInfo.PythonLibDirName = myAppAndUserInfo.AppRootDir & "\Python27\Lib"
 
-        myAppAndUserInfo.GraphDir = myAppAndUserInfo.AppRootDir & "\Graphs"
-        myAppAndUserInfo.UtilGraphFile = myAppAndUserInfo.GraphDir & "\ProgramUtil.png"
-        myAppAndUserInfo.IOGraphFile = myAppAndUserInfo.GraphDir & "\IORate.png"
-        myAppAndUserInfo.MemoryGraphFile = myAppAndUserInfo.GraphDir & "\Memory.png"
-        myAppAndUserInfo.DiskQGraphFile = myAppAndUserInfo.GraphDir & "\DiskQ.png"
+        ' The picture boxes load the graphs through Image.FromFile, which takes only this
+        ' platform's separator, so these paths are joined with Path.Combine.
+        myAppAndUserInfo.GraphDir = Path.Combine(myAppAndUserInfo.AppRootDir, "Graphs")
+        myAppAndUserInfo.UtilGraphFile = Path.Combine(myAppAndUserInfo.GraphDir, "ProgramUtil.png")
+        myAppAndUserInfo.IOGraphFile = Path.Combine(myAppAndUserInfo.GraphDir, "IORate.png")
+        myAppAndUserInfo.MemoryGraphFile = Path.Combine(myAppAndUserInfo.GraphDir, "Memory.png")
+        myAppAndUserInfo.DiskQGraphFile = Path.Combine(myAppAndUserInfo.GraphDir, "DiskQ.png")
 
         myAppAndUserInfo.RRDToolDir = myAppAndUserInfo.AppRootDir & "\RRDTool"
         myAppAndUserInfo.RRDToolFileName = "RRDTool.exe"

@@ -378,7 +378,7 @@ End_Proc_Exit:
                 ' The search only moves toward newer samples. An estimate already at or after
                 ' MouseTime is returned as is.
                 If MixInfoEntry.TimeStamp(0) < MouseTime Then
-                    While MixInfoEntry.TimeStamp(0) < MouseTime And TimeStampNdx <= MixInfoSlotCount
+                    While MixInfoEntry.TimeStamp(0) < MouseTime And TimeStampNdx < MixInfoSlotCount
                         TimeStampNdx += 1
                         MixInfoEntry = MixInfoStack(TimeStampNdx)
                     End While

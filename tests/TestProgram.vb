@@ -19,6 +19,12 @@ Public Module TestProgram
     Return main
   End Function
 
+  ''' <summary>Runs one tick of the main timer loop, as the timer does.</summary>
+  Public Sub TickGetData(main As frmMainR1)
+    GetType(frmMainR1).GetMethod("tmrGetData_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+      Invoke(main, {main.tmrGetData, EventArgs.Empty})
+  End Sub
+
   ''' <summary>Connects on the Host options page as the user does.</summary>
   Public Function ConnectTo(main As frmMainR1, port As Integer) As frmOptionsSubformHost
     Dim hostPage = CType(main.OptionPanel.Controls(0), frmOptionsSubformHost)
