@@ -456,7 +456,7 @@ ErrorHandler:
             If clsMixInfoLvwItemComparer.Column = -1 Then Exit Sub
             ' The switch applies only to columns whose format code is within "DIC". Text columns
             ' stay on the text filter whatever the checkbox says.
-            If "DIC".Contains(HostDataDiskAttrFormats(DiskAttrsHostDataIndices(clsMixInfoLvwItemComparer.Column)).Format) Then
+            If "DIC".Contains(strMixInfoColFmts(clsMixInfoLvwItemComparer.Column)) Then
                 If chkFilterNumericAsText.Checked Then
                     Call ListViewFilter_Change(FilterType.TextFilter, clsMixInfoLvwItemComparer.Column)
                 Else

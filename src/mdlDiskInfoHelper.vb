@@ -857,8 +857,8 @@ NormalExit:
                 FamilyName = UnitKeyValueItem.Value.Name
                 If DiskFamiliesToMonitor_INI.Count <= 0 Or (DiskFamiliesToMonitor_INI.Count > 0 And DiskFamiliesToMonitor_INI.Contains(FamilyName, StringComparer.OrdinalIgnoreCase)) Then
                     ' Example: two units with Capacity 1000 and 3000 give a family Capacity of
-                    ' 4000. Deltas and percentages are not summed, so a family row carries those
-                    ' values from the first unit seen.
+                    ' 4000. Deltas are not summed, so a family row carries those values from the
+                    ' first unit seen; its percentages follow its summed segments.
                     If FamDict.TryGetValue(FamilyName, FamilyDict) Then
                         'WE ARE IN FAMILY RECORD UPDATE MODE - NOT THE FIRST TIME PROCESSING A RECORD FOR THIS FAMILY
                         FamilyDict.Capacity = FamilyDict.Capacity + UnitKeyValueItem.Value.Capacity
@@ -871,6 +871,8 @@ NormalExit:
                         FamilyDict.TotalReadsPerSec = FamilyDict.TotalReadsPerSec + UnitKeyValueItem.Value.TotalReadsPerSec
                         FamilyDict.TotalWritesPerSec = FamilyDict.TotalWritesPerSec + UnitKeyValueItem.Value.TotalWritesPerSec
                         FamilyDict.TotalIOsPerSec = FamilyDict.TotalIOsPerSec + UnitKeyValueItem.Value.TotalIOsPerSec
+                        FamilyDict.AvailDiskPerCent = 100 * (FamilyDict.SegsAvail / FamilyDict.Capacity)
+                        FamilyDict.UsedDiskPerCent = 100 * (FamilyDict.SegsUsed / FamilyDict.Capacity)
                         FamilyDict.UpdateTime = Now
                         FamDict(FamilyName) = FamilyDict
                     Else
@@ -1328,7 +1330,7 @@ NormalExit:
                     ThresholdValList.Add(CInt(ThresholdVal))
                 End If
             Next
-            If ThresholdViolationSeen Then GlobalBool = True
+            If ThresholdViolationSeen AndAlso GlobalThresholdRecordExists Then GlobalBool = True
         Catch ex
             ermsg = ex.Message
             GoTo ErrorExit

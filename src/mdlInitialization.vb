@@ -735,6 +735,10 @@ ErrorExit:
         Dim ex As Exception
 
         Try
+            ' The ini's disk thresholds go into these; the global one has none until the ini sets it.
+            DiskUnitThresholdDict = New Dictionary(Of Integer, DiskThresholdstruct)
+            DiskFamilyThresholdDict = New Dictionary(Of String, DiskThresholdstruct)
+            DiskInfoGlobalThreshold = New DiskThresholdstruct(0)
 
             UtilizationThresholds.UsrUtil = 70
             UtilizationThresholds.MCPUtil = 30

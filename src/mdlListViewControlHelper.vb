@@ -75,7 +75,8 @@ Module mdlListViewControlHelper
         Dim curval As String
 
         Dim o As ListViewItem
-        For Each o In lvw.Items
+        ' A copy of the rows is walked, since rows are removed on the way.
+        For Each o In lvw.Items.Cast(Of ListViewItem).ToList()
             Select Case Col
                 Case 0
                     curval = o.Text.ToUpper
@@ -152,7 +153,8 @@ Err_out:
             Dim itemval As Decimal
             ' Row number shown in the error message, counting from 1.
             Dim idx As Integer = 1
-            For Each o In lvw.Items
+            ' A copy of the rows is walked, since rows are removed on the way.
+            For Each o In lvw.Items.Cast(Of ListViewItem).ToList()
                 Try
                     ' A non-numeric cell stops the whole filter. Rows already removed before it
                     ' stay removed.

@@ -572,8 +572,8 @@ End_Proc_Exit:
                 LogfileWriter.WriteLine("Restarting : " & MixLogFileTitle & ControlChars.NewLine)
                 LogfileWriter.WriteLine("Time" & ControlChars.Tab & _
                                         "  Mix#" & ControlChars.Tab & ControlChars.Tab & _
-                                        "  Name" & ControlChars.Tab & ControlChars.Tab & _
-                                        ControlChars.Tab & "CPU Rate")
+                                        "CPU Rate" & ControlChars.Tab & _
+                                        "  Name")
                 bolMixToolTipLogOutFileStreamOpen = True
             Catch ex As Exception
                 ' CreateNew throws if the file already exists. An existing file that could not be

@@ -57,6 +57,15 @@ Public Class IniFileTests
     End Using
   End Sub
 
+  <Fact>
+  Public Sub ASettingsFileWithOnlyPerDiskThresholdsIsRead()
+    StartNewRun()
+    SetThresholdDefaults()
+    Assert.False(ReadIni("DiskAttribute Disk, Used Disk", "Disk DMSFAM [Used Disk:80], PACKA"))
+    Assert.Equal(80, DiskFamilyThresholdDict("DMSFAM").ThresholdValuesArray(0))
+    Assert.False(DiskFamilyThresholdDict.ContainsKey("PACKA"))
+  End Sub
+
   Public Sub Dispose() Implements IDisposable.Dispose
     File.Delete(iniFile)
   End Sub

@@ -1,8 +1,9 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Test helper: while it is alive, a WinForms timer on the test's thread closes every message box
-''' the code under test opens (the modal loop of the box runs the timer) and keeps its title and text.
+''' Test helper: while it is alive, a WinForms timer on the test's thread closes every message box and
+''' pseudo message box the code under test opens (the box's modal loop runs the timer) and keeps
+''' its title and text.
 ''' </summary>
 Public Class MessageBoxCloser
   Implements IDisposable
@@ -15,6 +16,9 @@ Public Class MessageBoxCloser
       If frm.GetType.Name = "MessageBoxForm" Then
         Dim fld = frm.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Seen.Add(frm.Text & ": " & CStr(fld.GetValue(frm)))
+        frm.Close()
+      ElseIf TypeOf frm Is frmPseudoMsgBox AndAlso frm.Visible Then
+        Seen.Add(CStr(frm.Tag).Replace(CType(frm, frmPseudoMsgBox).pmbSeparator, ": "))
         frm.Close()
       End If
     Next

@@ -5,15 +5,33 @@ Imports System.Net.Sockets
 Public Module TestProgram
 
   ''' <summary>
-  ''' Shows the main window (its Load runs the whole start-up), after putting back the process-wide
-  ''' state a new process starts with. Start-up notices go to the caller's MessageBoxCloser.
+  ''' Puts back the process-wide state a new process starts with: connection, trial, polling, the
+  ''' lists the ini file fills and the Static locals of the program's routines.
   ''' </summary>
-  Public Function StartMainWindow() As frmMainR1
+  Public Sub StartNewRun()
     WinsockStatus = WinsockConst.Unknown
     WinsockRslt = WinsockConst.Unknown
     myAppAndUserInfo.ExpiredTrialVersion = False
     myAppAndUserInfo.MissingLKAllowedExecutionTime = 0
     bolDisableTmrGetData = False
+    DiskAttrsFromIniFile.Clear()
+    DiskAttrsHostDataIndices.Clear()
+    DiskFamiliesToMonitor_INI.Clear()
+    DiskUnitsToMonitor_INI.Clear()
+    DiskUnitInfoDict.Clear()
+    For Each staticLocal In GetType(frmMainR1).Assembly.GetTypes().
+        SelectMany(Function(t) t.GetFields(Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)).
+        Where(Function(f) f.Name.StartsWith("$STATIC$"))
+      staticLocal.SetValue(Nothing, Nothing)
+    Next
+  End Sub
+
+  ''' <summary>
+  ''' Shows the main window in a new run; its Load runs the whole start-up. Start-up notices go to
+  ''' the caller's MessageBoxCloser.
+  ''' </summary>
+  Public Function StartMainWindow() As frmMainR1
+    StartNewRun()
     Dim main = PerformanceDoctor.My.MyProject.Forms.frmMainR1
     main.Show()
     Return main

@@ -43,7 +43,8 @@ Module HostProgram
     ''' <summary>The SAMPLE line fields in file order; TotalUtil is added as UsrUtil + MCPUtil.</summary>
     ReadOnly SampleNames As String() = {"UsrUtil", "MCPUtil", "UserIOs", "UserIOKBs", "MCPIOs", "MCPIOKBs",
                                         "DCIOs", "DCIOKBs", "IOR", "AvailCoreWDs", "SaveCoreWDs", "NonSaveCoreWDs"}
-    Const MixHeader As String = "Mix#D#60;Type#A#50;Task Name#A#300;Proc Time / CPU Rate#T#110"
+    ''' <summary>The last column: the processor time in seconds or the CPU rate in %, as requested.</summary>
+    Const MixHeader As String = "Mix#D#60;Type#A#50;Task Name#A#300;Proc Secs / CPU %#D#110"
     Const DiskHeader As String = "Unit Num#I#0#R#0;Disk Name#A#0#L#1;Base Unit#I#0#C#2;Fam Ndx#I#0#C#3;" &
                                  "Pack Type#A#0#C#4;Capacity (Segs)#C#0#C#5;Avail (Segs)#C#0#C#6;QueuedIOs#C#0#C#8;" &
                                  "IOs#C#0#C#9;Reads#C#0#C#10;Writes#C#0#C#11"
@@ -177,15 +178,9 @@ Module HostProgram
         If header = "HEADERREC" Then lines.Add("HEADERINFO" & vbTab & MixHeader)
         For Each row In rows.Take(count)
             lines.Add(String.Format(Inv, "{0}{1}{2};{3};{4}", row.Entry.Number, vbTab, row.Entry.Type, row.Entry.Name,
-                                    If(byRate, row.Value.ToString("0.00", Inv), ProcTime(row.Value))))
+                                    row.Value.ToString("0.00", Inv)))
         Next
         Return lines
-    End Function
-
-    ''' <summary>Seconds as minutes "m" seconds, e.g. 754.56 as 12m34.56.</summary>
-    Function ProcTime(seconds As Double) As String
-        Dim hundredths = CLng(Math.Round(seconds * 100))
-        Return String.Format(Inv, "{0}m{1:00}.{2:00}", hundredths \ 6000, (hundredths Mod 6000) \ 100, hundredths Mod 100)
     End Function
 
     Function DisksReply(words As List(Of (Text As String, Offset As Integer))) As List(Of String)
