@@ -8,14 +8,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 <Collection("Program")>
 Public Class DiskAndMixTests
 
-  Private Function ConnectedOnPage(host As HostStandIn, page As Integer) As frmMainR1
-    Dim main = StartMainWindow()
-    ConnectTo(main, host.Port)
-    main.tmrGetData.Enabled = False
-    main.TabControl.SelectedIndex = page
-    Return main
-  End Function
-
   ''' <summary>A click on a column header, as the list view raises it.</summary>
   Private Sub ClickHeader(list As ListView, title As String)
     Dim column = list.Columns.Cast(Of ColumnHeader).First(Function(c) c.Text.Trim = title).Index

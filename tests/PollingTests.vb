@@ -5,22 +5,10 @@ Imports System.IO
 <Collection("Program")>
 Public Class PollingTests
 
-  ''' <summary>
-  ''' Connected, with a database to poll into, the processor page shown and the timer left to the test.
-  ''' </summary>
-  Private Function ConnectedOnProcessorPage(host As HostStandIn) As frmMainR1
-    Dim main = StartMainWindow()
-    EnsureDatabase()
-    ConnectTo(main, host.Port)
-    main.tmrGetData.Enabled = False
-    main.TabControl.SelectedIndex = ProcUtilTabNdx
-    Return main
-  End Function
-
   <Fact>
   Public Sub ATickFillsTheStatisticsAndTheProcessorGauge()
     Using host As New HostStandIn, boxes As New MessageBoxCloser
-      Dim main = ConnectedOnProcessorPage(host)
+      Dim main = ConnectedOnPage(host, ProcUtilTabNdx)
       Try
         TickGetData(main)
         ' The data file's first sample.
@@ -67,7 +55,7 @@ Public Class PollingTests
   <Fact>
   Public Sub HoveringOverTheGraphListsTheTasksSampledThen()
     Using host As New HostStandIn, boxes As New MessageBoxCloser
-      Dim main = ConnectedOnProcessorPage(host)
+      Dim main = ConnectedOnPage(host, ProcUtilTabNdx)
       Try
         Dim procUtil = PerformanceDoctor.My.MyProject.Forms.frmProcUtil
         TickGetData(main)
@@ -91,7 +79,7 @@ Public Class PollingTests
   Public Sub WhenTheHostStopsAnsweringPollingStops()
     Dim boxes As New MessageBoxCloser
     Dim host As New HostStandIn
-    Dim main = ConnectedOnProcessorPage(host)
+    Dim main = ConnectedOnPage(host, ProcUtilTabNdx)
     Try
       TickGetData(main)
       host.Dispose()
@@ -103,9 +91,5 @@ Public Class PollingTests
       main.Close()
       boxes.Dispose()
     End Try
-  End Sub
-
-  Private Sub EnsureDatabase()
-    If Not File.Exists(Path.Combine(Application.StartupPath, "Databases", "Utilization24hrs.rrd")) Then CreateDB()
   End Sub
 End Class

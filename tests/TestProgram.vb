@@ -43,6 +43,24 @@ Public Module TestProgram
       Invoke(main, {main.tmrGetData, EventArgs.Empty})
   End Sub
 
+  ''' <summary>
+  ''' Started and connected, with a database to poll into, the given page shown and the main timer
+  ''' left to the test.
+  ''' </summary>
+  Public Function ConnectedOnPage(host As HostStandIn, page As Integer) As frmMainR1
+    Dim main = StartMainWindow()
+    EnsureDatabase()
+    ConnectTo(main, host.Port)
+    main.tmrGetData.Enabled = False
+    main.TabControl.SelectedIndex = page
+    Return main
+  End Function
+
+  ''' <summary>Creates the RRDTool database, as Create DB does, unless it is there.</summary>
+  Public Sub EnsureDatabase()
+    If Not IO.File.Exists(IO.Path.Combine(Application.StartupPath, "Databases", "Utilization24hrs.rrd")) Then CreateDB()
+  End Sub
+
   ''' <summary>Connects on the Host options page as the user does.</summary>
   Public Function ConnectTo(main As frmMainR1, port As Integer) As frmOptionsSubformHost
     Dim hostPage = CType(main.OptionPanel.Controls(0), frmOptionsSubformHost)
