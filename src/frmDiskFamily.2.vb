@@ -455,7 +455,6 @@ errorHandler:
         End If
 
         lvDiskFamilies.SuspendLayout()
-        lvDiskFamilies.SuspendLayout()
 
         ' The list is rebuilt from DiskFamilyInfoDict before filtering, so each filter applies to
         ' the full data set rather than to rows left by an earlier filter.
