@@ -54,19 +54,17 @@ Partial Public Class frmIORate
                     If myMixInfo.MixNum(0) <> 0 Then
                         strSavedToolTipTask = myMixInfo.ToolTip
                         If myAppAndUserInfo.glbDebugging Then strSavedToolTipTask = strSavedToolTipTask _
-                        & vbCrLf + "X:" + currentX.ToString + ", Mouse Calculated Time:" + hoverTime.ToString("hh:mm:ss")
+                        & vbCrLf + "X:" + currentX.ToString + ", Mouse Calculated Time:" + hoverTime.ToString("HH:mm:ss")
                     Else
                         If myAppAndUserInfo.glbDebugging Then
                             strSavedToolTipTask = "Program Calculated Time=" + hoverTime.ToString("T") & ", SecsPerPixel = " & SecsPerPixel & vbCrLf
                             strSavedToolTipTask = strSavedToolTipTask & "Mouse X:" & currentX & ", Y:" & currentY & ";MixInfo Index= " & todaysMixInfoNdx & ": "
                         End If
-                        ' "hh" is a 12-hour clock with no AM/PM marker, unlike the "T" pattern
-                        ' used elsewhere.
-                        strSavedToolTipTask = strSavedToolTipTask & "No Mix Info was recorded at " + hoverTime.ToString("hh:mm:ss")
+                        strSavedToolTipTask = strSavedToolTipTask & "No Mix Info was recorded at " + hoverTime.ToString("HH:mm:ss")
                     End If
                 Else
                     If myAppAndUserInfo.GraphEndTimeEnabled Then
-                        strSavedToolTipTask = strSavedToolTipTask & "No Mix Info was recorded at " + hoverTime.ToString("hh:mm:ss")
+                        strSavedToolTipTask = strSavedToolTipTask & "No Mix Info was recorded at " + hoverTime.ToString("HH:mm:ss")
                     Else
                         strSavedToolTipTask = "Time=" + hoverTime.ToString("T") & vbCrLf
                         strSavedToolTipTask = strSavedToolTipTask & "Mouse X:" & currentX & ", Y:" & currentY
@@ -91,7 +89,7 @@ Partial Public Class frmIORate
                     strSavedToolTipTask = strSavedToolTipTask & "Mouse X:" & currentX & ", Y:" & currentY
                     strSavedToolTipTask = strSavedToolTipTask & ", Form Size=" & frmMainR1.Width & "," & frmMainR1.Height
                     strSavedToolTipTask = strSavedToolTipTask & ", pct Size=" & pctIORate.Height & "," & pctIORate.Width & vbCrLf
-                    strSavedToolTipTask = strSavedToolTipTask & " Calculated Time at Graph Borders: Left=" & mouseTime.ToString("hh:mm:ss") & ", Right=" & myAppAndUserInfo.IOGraphEndTimeStamp.ToString("T")
+                    strSavedToolTipTask = strSavedToolTipTask & " Calculated Time at Graph Borders: Left=" & mouseTime.ToString("HH:mm:ss") & ", Right=" & myAppAndUserInfo.IOGraphEndTimeStamp.ToString("T")
                     g_ToolTipActiveTasks.SetToolTip(pctIORate, strSavedToolTipTask)
                 End If
                 strSavedToolTipTask = "" '    'Cleared so "DoMouseClick" won't find valid data.

@@ -148,6 +148,7 @@ Error_Handler:
                     IO_IOgauge_CurrIndex = myAppAndUserInfo.IOGaugeIndex
                 End If
             Catch ex
+                If myAppAndUserInfo.IOGaugeIndex <> -1 Then IO_IOgauge_CurrIndex = myAppAndUserInfo.IOGaugeIndex
                 Comment = "My.Settings.Snapshot_ProcTimeGaugeNdx could not be retrieved"
                 Throw New ApplicationException(Comment)
             End Try

@@ -93,20 +93,20 @@ Public Class frmProcUtil
                     If CurrentMixEntry.MixNum(0) <> 0 Then
                         'there is a mix entry 
                         strSavedToolTipTask = CurrentMixEntry.ToolTip
-                        If myAppAndUserInfo.glbDebugging Then strSavedToolTipTask &= vbNewLine & "X:" & currentX.ToString() & ", Mouse Calculated Time:" & CalculatedEntryTime.ToString("hh:mm:ss")
+                        If myAppAndUserInfo.glbDebugging Then strSavedToolTipTask &= vbNewLine & "X:" & currentX.ToString() & ", Mouse Calculated Time:" & CalculatedEntryTime.ToString("HH:mm:ss")
                     Else
                         If myAppAndUserInfo.glbDebugging Then
                             strSavedToolTipTask = "Program Calculated Time=" & CalculatedEntryTime.ToString("T") & ", SecsPerPixel = " & SecsPerPixel & vbNewLine
                             strSavedToolTipTask &= "Mouse X:" & currentX & ", Y:" & currentY & ";MixInfo Index= " & MixInfoNdx & ": "
                         End If
-                        strSavedToolTipTask &= "No Mix Info was recorded at " & CalculatedEntryTime.ToString("hh:mm:ss")
+                        strSavedToolTipTask &= "No Mix Info was recorded at " & CalculatedEntryTime.ToString("HH:mm:ss")
                     End If
                 Else
                     ' A negative index is treated as an ordinary gap only when a fixed graph end
                     ' time is in use. In live mode it throws, and the tooltip keeps its previous
                     ' text.
                     If myAppAndUserInfo.GraphEndTimeEnabled Then
-                        strSavedToolTipTask &= "No Mix Info was recorded at " & CalculatedEntryTime.ToString("hh:mm:ss")
+                        strSavedToolTipTask &= "No Mix Info was recorded at " & CalculatedEntryTime.ToString("HH:mm:ss")
                     Else
                         strSavedToolTipTask = "Time=" & CalculatedEntryTime.ToString("T") & vbNewLine
                         strSavedToolTipTask &= "Mouse X:" & currentX & ", Y:" & currentY
@@ -127,7 +127,7 @@ Public Class frmProcUtil
                     strSavedToolTipTask = "Outside Graph area" & vbNewLine & "Mouse X:" & currentX & ", Y:" & currentY
                     strSavedToolTipTask &= ", Form Size=" & frmMainR1.Width & "," & frmMainR1.Height
                     strSavedToolTipTask &= ", pct Size=" & pctUtilizationGraph.Height & "," & pctUtilizationGraph.Width
-                    strSavedToolTipTask &= vbNewLine & " Calculated Time at Graph Borders: Left=" & CalculatedEntryTime.ToString("hh:mm:ss") & ", Right=" & myAppAndUserInfo.UtilGraphEndTimeStamp.ToString("T")
+                    strSavedToolTipTask &= vbNewLine & " Calculated Time at Graph Borders: Left=" & CalculatedEntryTime.ToString("HH:mm:ss") & ", Right=" & myAppAndUserInfo.UtilGraphEndTimeStamp.ToString("T")
 
                     g_ToolTipActiveTasks.SetToolTip(pctUtilizationGraph, strSavedToolTipTask)
                 End If
@@ -259,6 +259,7 @@ ErrorHandler: 's display error
                     PROC_ProcUtil_CurrIndex = myAppAndUserInfo.ProcGaugeIndex  'use the default from the INI file
                 End If
             Catch e 'calling error handler
+                If myAppAndUserInfo.ProcGaugeIndex <> -1 Then PROC_ProcUtil_CurrIndex = myAppAndUserInfo.ProcGaugeIndex
                 strerror = "My.Settings.Snapshot_ProcTimeGaugeNdx could not be retrieved"
                 Throw New System.ApplicationException(strerror)
             End Try
@@ -709,7 +710,9 @@ ErrorHandler: 's display error
                 Select Case e.KeyCode
                     Case Keys.C
                         e.Handled = True
-                        My.Computer.Clipboard.SetText(txtSelectedMixInfo.SelectedText)
+                        If txtSelectedMixInfo.SelectedText <> "" Then
+                            My.Computer.Clipboard.SetText(txtSelectedMixInfo.SelectedText)
+                        End If
                     Case Keys.V
                     Case Keys.X
                     Case Keys.A
