@@ -12,15 +12,18 @@ Public Class frmPseudoMsgBox
         Me.StartPosition = FormStartPosition.CenterScreen
     End Sub
 
+    Private Sub frmPseudoMsgBox_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        pseudoMsgBoxFont.Dispose()
+    End Sub
+
     Private Sub frmPseudoMsgBox_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' Tag must be set before the form is shown; Nothing here throws on every repaint.
         Dim sPMB As String = Me.Tag.ToString
         Dim indSepartor As Integer = sPMB.IndexOf(pmbSeparator, 0)
         Dim stringToDisplay As String
 
-        ' A separator at index 0 (empty title) falls through like a missing one, so the whole tag,
-        ' marker included, is drawn.
-        If indSepartor > 0 Then
+        ' A separator at index 0 (empty title) still splits off the body, leaving an empty title.
+        If indSepartor >= 0 Then
             '  set the text for the form Title
             Me.Text = sPMB.Substring(0, indSepartor)
 
