@@ -255,6 +255,7 @@ ErrorHandler:
 
 
       'Second: Get the new IO gauge and update it
+      bolFoundGauge = False
       PanelCtl = CType(Me.Controls("tlpDiskUse"), TableLayoutPanel)
       ctlGaugeGroupbox = PanelCtl.Controls("grpIORate") '--> this is the groupbox object
       For Each GStruct In ctlGaugeGroupbox.Controls
