@@ -365,10 +365,8 @@ ShowError:
                 ' first index plus this count less one as the highest tried; for example, first
                 ' index 14 with six children gives 19.
                 CurrentIndex += 1
-                ' This is a substring match, so index 1 also matches GaugeContainer10 through
-                ' GaugeContainer19. bolFound can be True while no control has the exact name
-                ' looked up at the end.
-                If grpCtl2.Name.Contains("GaugeContainer" & GaugeToFind_Index) Then
+                ' This is an exact name match, the same name that is looked up at the end.
+                If grpCtl2.Name = ("GaugeContainer" & GaugeToFind_Index) Then
                     bolFound = True
                 End If
                 ' This is set inside the loop, so a group box with no child controls gets no
