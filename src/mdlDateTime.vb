@@ -15,7 +15,7 @@ Module mdlDateTime
         min = CInt(span.TotalMilliseconds)
 
 
-        Return dteNow
+        Return dteMidNight
 
     End Function
     Public Sub SetMidnightTimer()
