@@ -24,18 +24,20 @@ Module mdlFormsInContainerHelper
         If Not ContnrCtrl Is Nothing Then
             ' Embed a form into the specified cotainer control.
             ' First remove any existing children within this cotainer control.
-            For Each ctrl In ContnrCtrl.Controls
+            For i As Integer = ContnrCtrl.Controls.Count - 1 To 0 Step -1
+                ctrl = ContnrCtrl.Controls(i)
                 ctrl.Dispose()
-            Next ctrl
+            Next i
             ContnrCtrl.Controls.Clear()
             ' Then finally add the Tab to the cotainer .
             ContnrCtrl.Controls.Add(frmToEmbed)
         Else
             ' Embed a form into the default Containter control "Panel1".
             ' First remove any existing children within the host's control container "Panel1". 
-            For Each ctrl In frmHost.Controls("Panel1").Controls
+            For i As Integer = frmHost.Controls("Panel1").Controls.Count - 1 To 0 Step -1
+                ctrl = frmHost.Controls("Panel1").Controls(i)
                 ctrl.Dispose()
-            Next ctrl
+            Next i
             frmHost.Controls("Panel1").Controls.Clear()
             ' Then finally add the Tab to the host's "Panel1" container.
             frmHost.Controls("Panel1").Controls.Add(frmToEmbed)
