@@ -260,7 +260,9 @@ ErrorExit:
 
         ' The second call recomputes every gauge global from whatever the *Max values hold after
         ' the file is read.
-        InitializeIOandUserRateGlobals()
+        If InitializeIOandUserRateGlobals() Then
+            GoTo ErrorExit
+        End If
 
 
         ' This runs only if CollectMixInfo is still True after the file is read.
@@ -527,14 +529,13 @@ ErrorExit:
             End If
             Dim InputParameterFile As StreamReader
             ' The name in ParamFileName is preferred and the older name is used only when it is
-            ' missing. Both names are relative, so they resolve against the current working
-            ' directory.
-            If System.IO.File.Exists(myAppAndUserInfo.ParamFileName) Then
-                InputParameterFile = New StreamReader(myAppAndUserInfo.ParamFileName)
+            ' missing. Both names are looked for in the folder of the executable.
+            If System.IO.File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, myAppAndUserInfo.ParamFileName)) Then
+                InputParameterFile = New StreamReader(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, myAppAndUserInfo.ParamFileName))
             Else
                 ' If neither file exists, the constructor raises an error that the outer Catch
                 ' reports as the file not being found.
-                InputParameterFile = New StreamReader(myAppAndUserInfo.ParamFileNameOriginal)
+                InputParameterFile = New StreamReader(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, myAppAndUserInfo.ParamFileNameOriginal))
             End If
             Try
                 Do

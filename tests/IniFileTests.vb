@@ -66,6 +66,22 @@ Public Class IniFileTests
     Assert.False(DiskFamilyThresholdDict.ContainsKey("PACKA"))
   End Sub
 
+  <Fact>
+  Public Sub TheSettingsFileBesideTheProgramIsFoundFromAnyFolder()
+    Dim startFolder = Environment.CurrentDirectory
+    Environment.CurrentDirectory = Path.GetTempPath()
+    Try
+      Using boxes As New MessageBoxCloser
+        StartNewRun()
+        SetThresholdDefaults()
+        myAppAndUserInfo.ParamFileName = "PerformanceDoctor.ini"
+        Assert.False(InitializeParametersFromIniFile(Nothing, New List(Of String)), boxes.AllText)
+      End Using
+    Finally
+      Environment.CurrentDirectory = startFolder
+    End Try
+  End Sub
+
   Public Sub Dispose() Implements IDisposable.Dispose
     File.Delete(iniFile)
   End Sub

@@ -1,8 +1,8 @@
 Imports System.IO
 
 ''' <summary>
-''' The program keeps its folders beside its executable and reads its settings file from the current
-''' folder. Under the test host the executable is the host's, so this fixture makes those folders
+''' The program keeps its folders beside its executable and reads its settings file from beside its
+''' assembly. Under the test host the executable is the host's, so this fixture makes those folders
 ''' there (and removes what it made afterwards) and runs the tests in the test output folder, where
 ''' the build puts the shipped PerformanceDoctor.ini.
 ''' </summary>
