@@ -204,6 +204,7 @@ Err_out:
             Next
         Catch ex As Exception
             bolErr = True
+            errString = ex.Message
         End Try
 
 
