@@ -935,10 +935,10 @@ Partial Class frmSnapshots
         Series9.Name = "Series1"
         Me.Chart22.Series.Add(Series9)
 
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
+        Me.InitializeCharts()
+        Me.InitializeCircularGauges()
+        Me.InitializeGaugeContainers()
+        Me.InitializeLayout()
     End Sub
 
 End Class

@@ -5,7 +5,7 @@ Partial Class frmSnapshots
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeGaugeContainers()
         Dim StateIndicator6 As Dundas.Gauges.WinControl.StateIndicator = New Dundas.Gauges.WinControl.StateIndicator
         Dim State30 As Dundas.Gauges.WinControl.State = New Dundas.Gauges.WinControl.State
         Dim InputValue30 As Dundas.Gauges.WinControl.InputValue = New Dundas.Gauges.WinControl.InputValue
