@@ -366,7 +366,7 @@ ShowError:
                 ' index 14 with six children gives 19.
                 CurrentIndex += 1
                 ' This is an exact name match, the same name that is looked up at the end.
-                If grpCtl2.Name = ("GaugeContainer" & GaugeToFind_Index) Then
+                If grpCtl2.Name = "GaugeContainer" & GaugeToFind_Index Then
                     bolFound = True
                 End If
                 ' This is set inside the loop, so a group box with no child controls gets no
