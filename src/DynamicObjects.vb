@@ -88,7 +88,7 @@ PROC_ERR:
             MsgBox("Error in procedure : Init in mdlDynamicObjects" & vbCrLf, _
                   MsgBoxStyle.Exclamation, "Init")
         End If
-        Resume PROC_EXIT
+        Return False
     End Function
 
     Public Sub IRONPYTHONPATH_envVarSetup()
@@ -510,7 +510,7 @@ PROC_ERR:
             MsgBox("Error in procedure : ObjectOperationsCPPerfMon" & vbCrLf, _
                   MsgBoxStyle.Exclamation, "ObjectOperationsCPPerfMon")
         End If
-        Resume PROC_EXIT
+        Return False
     End Function
 
     Public Function GetSourceCode(ByVal filename As String) As String

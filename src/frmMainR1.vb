@@ -23,9 +23,9 @@ Public Class frmMainR1
         End If
         Me.Size = New Size(myAppAndUserInfo.FormWidth, myAppAndUserInfo.FormHeight)
 
-        DynamicObjects.Init(txtPythonStdOut)
-        ' setHostData shows its own error; the window stays so the debug panel can be read.
-        If DynamicObjects.setHostData() Then
+        ' Init and setHostData show their own errors; the window stays so the debug panel can be
+        ' read.
+        If Not DynamicObjects.Init(txtPythonStdOut) OrElse DynamicObjects.setHostData() Then
             tsslLabel1.Text = "The data gatherer could not be set up. See the debug panel."
         End If
 

@@ -19,4 +19,14 @@ Public Class StartTests
       End Try
     End Using
   End Sub
+
+  <Fact>
+  Public Sub ADataGathererScriptThatFailsIsReportedAsAFailedSetUp()
+    Using boxes As New MessageBoxCloser
+      StartMainWindow().Close()
+      Dim handle As Object = Nothing
+      Assert.False(ObjectOperationsCPPerfMon("raise Exception('no data gatherer')", handle, handle, handle, handle, handle, handle, handle, handle))
+      Assert.Contains("Error in procedure : ObjectOperationsCPPerfMon", boxes.AllText)
+    End Using
+  End Sub
 End Class
