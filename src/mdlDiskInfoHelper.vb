@@ -68,7 +68,7 @@ Module mdlDiskInfoHelper
     Public HostDataDiskAttrFormats(100) As DiskAttrFormatStruct
 
     Public DiskUnitInfoDict As New Dictionary(Of Integer, DiskInfoItem)
-    Public DiskFamilyInfoDict As New Dictionary(Of String, DiskInfoItem)
+    Public DiskFamilyInfoDict As New Dictionary(Of String, DiskInfoItem)(StringComparer.OrdinalIgnoreCase)
 
     Public DiskFamiliesToMonitor_INI As New List(Of String)
     Public DiskUnitsToMonitor_INI As New List(Of Integer)
@@ -312,7 +312,7 @@ NormalExit:
     Public Function GetDataItem(ByVal HostDataNdx As Integer, ByVal DiskDataStruct As DiskInfoItem) As Single
         Dim ermsg As String = ""
         Dim DataItemString As String = ""
-        Dim DataItemValue As Single = -1
+        Dim DataItemValue As Single = Single.NaN
         Dim ex As Exception
         Try
             Select Case HostDataNdx
@@ -343,9 +343,9 @@ NormalExit:
                 Case 21 : DataItemValue = DiskDataStruct.UsedDiskPerCent
                 Case Else : ermsg = "Unexpected ""HostDataNdx"" = " & CStr(HostDataNdx) & " while trying to extract data from  Disk Info Structure for " & DiskDataStruct.Name : Throw New ApplicationException(ermsg)
             End Select
-            ' -1 is the "not set" marker. The text fields 1 and 4 never set DataItemValue, so
-            ' asking for them always ends here.
-            If DataItemValue = -1 Then ermsg = " A data item returned a -1 for its value -> ERROR. HostDataNdx = " & CStr(HostDataNdx) : Throw New ApplicationException(ermsg)
+            ' NaN is the "not set" marker, as a change can be -1. The text fields 1 and 4 never
+            ' set DataItemValue, so asking for them always ends here.
+            If Single.IsNaN(DataItemValue) Then ermsg = " A data item returned no value -> ERROR. HostDataNdx = " & CStr(HostDataNdx) : Throw New ApplicationException(ermsg)
 
             Return DataItemValue
         Catch ex
@@ -978,15 +978,14 @@ GetCommand:
                         Select Case OneFieldNdx
                             Case 0 : DiskInfoCurrentEntry.UnitNum = CInt(fieldstring)
                             ' Any one of four conditions admits the unit: no unit filter, its ukey
-                            ' is listed, no family filter, or its Name is listed. The Name check
-                            ' here uses List.Contains and so is case-sensitive, while
-                            ' BuildFamilyDictionary ignores case.
+                            ' is listed, no family filter, or its Name is listed, in any case as
+                            ' in BuildFamilyDictionary.
                             Case 1 : DiskInfoCurrentEntry.Name = fieldstring
                                 'CHECK TO SEE IF THIS UNIT IS ONE OF THOSE THE USER SELECTED TO MONITOR ?
                                 'IF NOT, CERTAINLY DON'T ADD IT TO THE DICT.
 
                                 'IF NO DISK NAME FILTERS WERE DEFINED IN THE INI FILE, THEN INCLUDE EVERY UNIT DISK NAME IN THE STRUCT
-                                If DiskUnitsToMonitor_INI.Count <= 0 Or DiskUnitsToMonitor_INI.Contains(ukey) Or (DiskFamiliesToMonitor_INI.Count <= 0 Or DiskFamiliesToMonitor_INI.Contains(DiskInfoCurrentEntry.Name)) Then
+                                If DiskUnitsToMonitor_INI.Count <= 0 Or DiskUnitsToMonitor_INI.Contains(ukey) Or (DiskFamiliesToMonitor_INI.Count <= 0 Or DiskFamiliesToMonitor_INI.Contains(DiskInfoCurrentEntry.Name, StringComparer.OrdinalIgnoreCase)) Then
                                     AddThisUnit = True
                                 Else
                                     ' Jumping out of the field loop leaves AddThisUnit False, so

@@ -738,7 +738,7 @@ ErrorExit:
         Try
             ' The ini's disk thresholds go into these; the global one has none until the ini sets it.
             DiskUnitThresholdDict = New Dictionary(Of Integer, DiskThresholdstruct)
-            DiskFamilyThresholdDict = New Dictionary(Of String, DiskThresholdstruct)
+            DiskFamilyThresholdDict = New Dictionary(Of String, DiskThresholdstruct)(StringComparer.OrdinalIgnoreCase)
             DiskInfoGlobalThreshold = New DiskThresholdstruct(0)
 
             UtilizationThresholds.UsrUtil = 70

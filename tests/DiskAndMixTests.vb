@@ -87,6 +87,21 @@ Public Class DiskAndMixTests
   End Sub
 
   <Fact>
+  Public Sub AFallOfOneInAChangeIsCheckedAsAValue()
+    Using boxes As New MessageBoxCloser
+      SetThresholdDefaults()
+      Dim queueGrowth As New DiskThresholdstruct(1) With {.ThresholdHostDataIndicesArrayCount = 1}
+      queueGrowth.ThresholdHostDataIndicesArray(0) = QueueDepthDeltaVal
+      DiskUnitThresholdDict.Add(40, queueGrowth)
+      Dim seen, isGlobal As Boolean
+      Assert.False(CheckAllThresholds(New DiskInfoItem With {.UnitNum = 40, .QueueDepthDelta = -1}, False, seen,
+                                      New List(Of Integer), New List(Of Integer), New List(Of Integer), isGlobal))
+      Assert.False(seen)
+      Assert.Equal("", boxes.AllText)
+    End Using
+  End Sub
+
+  <Fact>
   Public Sub TheMixListShowsTheTasksAsAskedFor()
     Using host As New HostStandIn, boxes As New MessageBoxCloser
       myAppAndUserInfo.IncludeSuppressedEntries = False
