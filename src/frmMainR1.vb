@@ -174,9 +174,11 @@ ErrorHandler:
 
     ''' <summary>
     ''' The one-shot that gives the main timer loop a chance to exit after an error stopped it:
-    ''' the loop stays off until the next Connect.
+    ''' the loop stays off until the next Connect. While the tick still waits in its message box,
+    ''' it ticks again later, so the tick ends with the loop stopped.
     ''' </summary>
     Private Sub tmrOneTime_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrOneTime.Tick
+        If bolTickBusy Then Exit Sub
         tmrOneTime.Enabled = False
         tmrGetData.Enabled = False
         bolDisableTmrGetData = False

@@ -83,6 +83,8 @@ Public Class PollingTests
     Try
       TickGetData(main)
       host.Dispose()
+      ' The one-shot comes while the box is still up, as it does while a user reads it.
+      main.tmrOneTime.Interval = 1
       TickGetData(main)
       Assert.False(main.tmrGetData.Enabled)
       Assert.True(main.tmrOneTime.Enabled)
